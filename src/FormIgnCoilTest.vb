@@ -1,0 +1,69 @@
+Public Class FormIgnCoilTest
+
+    Private Sub FormIgnCoilTest_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        ' Starts the coil test; Timer1, enabled in the designer, first ticks 500 ms later.
+        AVR_SendCommand(6)
+
+    End Sub
+
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+
+        Dim rtn As String
+
+        AVR_SetAddress(0)
+        rtn = Avr_ReadData()
+
+        ' IGN Coil1
+
+        AVR_SetAddress(34)
+        rtn = Avr_ReadData()             ' Dwell time
+        ' The board returns hex text in tenths, e.g. "1E" is 30, shown as 3.0 ms. Non-hex text
+        ' throws.
+        Dim dwell As Decimal = Convert.ToInt16(rtn, 16) / 10
+        rtn = dwell.ToString("F1")
+        LabelDwell1.Text = rtn & " ms"
+
+        AVR_SetAddress(35)
+        rtn = Avr_ReadData()             ' Current
+        Dim current As Decimal = Convert.ToInt16(rtn, 16) / 10
+        rtn = current.ToString("F1")
+        LabelCurrent1.Text = rtn & " A"
+
+        AVR_SetAddress(36)
+        rtn = Avr_ReadData()             ' Error
+        ' A flag of 1 replaces both readings with "--".
+        If (rtn = 1) Then
+            LabelError1.Text = "Error !"
+            LabelDwell1.Text = "--"
+            LabelCurrent1.Text = "--"
+        End If
+
+        ' IGN Coil2
+
+        AVR_SetAddress(37)
+        rtn = Avr_ReadData()             ' Dwell time
+        dwell = Convert.ToInt16(rtn, 16) / 10
+        rtn = dwell.ToString("F1")
+        LabelDwell2.Text = rtn & " ms"
+
+        AVR_SetAddress(38)
+        rtn = Avr_ReadData()             ' Current
+        current = Convert.ToInt16(rtn, 16) / 10
+        rtn = current.ToString("F1")
+        LabelCurrent2.Text = rtn & " A"
+
+        AVR_SetAddress(39)
+        rtn = Avr_ReadData()             ' Error
+        If (rtn = 1) Then
+            LabelError2.Text = "Error !"
+            LabelDwell2.Text = "--"
+            LabelCurrent2.Text = "--"
+        End If
+
+        ' Stops the timer after one pass, so each coil is read only once per opening of the form.
+        Timer1.Enabled = False
+
+    End Sub
+
+End Class

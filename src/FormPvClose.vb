@@ -1,0 +1,2 @@
+Partial Class FormPvClose
+End Class

@@ -1,0 +1,2 @@
+Partial Class FormPvOpen
+End Class
