@@ -1,0 +1,42 @@
+' Shared helper of the tests that talk to the board: starts its stand-in (stubs/) on a
+' pseudo-terminal, as start.sh does, on its own copy of stubs/device.txt. Dispose closes the
+' program's forms and port and stops the stand-in.
+Public Class Board
+    Implements IDisposable
+
+    Public ReadOnly PortPath As String
+    Public ReadOnly StateFile As String
+    Private ReadOnly folder As String
+    Private ReadOnly socat As Process
+
+    ' edit and replacement: text of device.txt to change in this copy
+    Public Sub New(Optional ByVal edit As String = "", Optional ByVal replacement As String = "")
+        Dim root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../.."))
+        folder = Path.Combine(Path.GetTempPath(), "piis-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        StateFile = Path.Combine(folder, "device.txt")
+        PortPath = Path.Combine(folder, "tty")
+        Dim state As String = File.ReadAllText(Path.Combine(root, "stubs/device.txt"))
+        If edit <> "" Then state = state.Replace(edit, replacement)
+        File.WriteAllText(StateFile, state)
+        ' the program keeps heu02uspw.dat in the Templates folder
+        Environment.SetEnvironmentVariable("XDG_TEMPLATES_DIR", folder)
+        socat = Process.Start("socat", "PTY,link=" & PortPath & ",raw,echo=0 EXEC:""mono " &
+                              Path.Combine(root, "stubs/bin/Debug/net48/AvrDevice.exe") & " " & StateFile & """")
+        For i As Integer = 1 To 50
+            If File.Exists(PortPath) Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        MyProject.Forms.FormUsernamePassword = Nothing
+        MyProject.Forms.Form1 = Nothing
+        avrPort.Close()
+        avrConnectStatus = 0
+        socat.Kill()
+        socat.WaitForExit()
+        Directory.Delete(folder, True)
+    End Sub
+
+End Class
