@@ -5,6 +5,7 @@ set -e
 cd "$(dirname "$0")"
 dotnet build src -nologo -v q
 dotnet build stubs -nologo -v q
+mkdir -p "$HOME/Templates"   # where the program keeps heu02uspw.dat
 cp stubs/device.txt /tmp/piis-device.txt
 socat PTY,link=/tmp/ttyPIIS,raw,echo=0 EXEC:"mono stubs/bin/Debug/net48/AvrDevice.exe /tmp/piis-device.txt" &
 trap 'kill $!' EXIT

@@ -22,6 +22,8 @@ Partial Class Form1
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.LabelPort = New System.Windows.Forms.Label()
+        Me.ComboBoxPort = New System.Windows.Forms.ComboBox()
         Me.LabelDevice = New System.Windows.Forms.Label()
         Me.LabelDescription = New System.Windows.Forms.Label()
         Me.LabelStaticAngle = New System.Windows.Forms.Label()
@@ -55,6 +57,7 @@ Partial Class Form1
         Me.MapSwitch = New System.Windows.Forms.CheckBox()
         Me.InvertPickupPolarity = New System.Windows.Forms.CheckBox()
         Me.HighLevelStop = New System.Windows.Forms.CheckBox()
+        Me.ButtonConnect = New System.Windows.Forms.Button()
         Me.LabelMapRow1 = New System.Windows.Forms.Label()
         Me.LabelMapRow2 = New System.Windows.Forms.Label()
         Me.LabelMapRow3 = New System.Windows.Forms.Label()
@@ -75,12 +78,27 @@ Partial Class Form1
         CType(Me.ShiftLight, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
+        'LabelPort
+        '
+        Me.LabelPort.AutoSize = True
+        Me.LabelPort.Location = New System.Drawing.Point(12, 15)
+        Me.LabelPort.Name = "LabelPort"
+        Me.LabelPort.TabIndex = 0
+        Me.LabelPort.Text = "Port:"
+        '
+        'ComboBoxPort
+        '
+        Me.ComboBoxPort.Location = New System.Drawing.Point(50, 12)
+        Me.ComboBoxPort.Name = "ComboBoxPort"
+        Me.ComboBoxPort.Size = New System.Drawing.Size(150, 21)
+        Me.ComboBoxPort.TabIndex = 1
+        '
         'LabelDevice
         '
         Me.LabelDevice.AutoSize = True
         Me.LabelDevice.Location = New System.Drawing.Point(300, 15)
         Me.LabelDevice.Name = "LabelDevice"
-        Me.LabelDevice.TabIndex = 0
+        Me.LabelDevice.TabIndex = 2
         Me.LabelDevice.Text = ""
         '
         'LabelDescription
@@ -89,7 +107,7 @@ Partial Class Form1
         Me.LabelDescription.Size = New System.Drawing.Size(150, 20)
         Me.LabelDescription.Location = New System.Drawing.Point(380, 12)
         Me.LabelDescription.Name = "LabelDescription"
-        Me.LabelDescription.TabIndex = 1
+        Me.LabelDescription.TabIndex = 3
         Me.LabelDescription.Text = ""
         '
         'LabelStaticAngle
@@ -97,7 +115,7 @@ Partial Class Form1
         Me.LabelStaticAngle.AutoSize = True
         Me.LabelStaticAngle.Location = New System.Drawing.Point(12, 48)
         Me.LabelStaticAngle.Name = "LabelStaticAngle"
-        Me.LabelStaticAngle.TabIndex = 2
+        Me.LabelStaticAngle.TabIndex = 4
         Me.LabelStaticAngle.Text = "Static angle"
         '
         'StaticAngle
@@ -107,14 +125,14 @@ Partial Class Form1
         Me.StaticAngle.Maximum = New Decimal(New Integer() {65535, 0, 0, 65536})
         Me.StaticAngle.Name = "StaticAngle"
         Me.StaticAngle.Size = New System.Drawing.Size(70, 20)
-        Me.StaticAngle.TabIndex = 3
+        Me.StaticAngle.TabIndex = 5
         '
         'LabelRevLimit1
         '
         Me.LabelRevLimit1.AutoSize = True
         Me.LabelRevLimit1.Location = New System.Drawing.Point(12, 74)
         Me.LabelRevLimit1.Name = "LabelRevLimit1"
-        Me.LabelRevLimit1.TabIndex = 4
+        Me.LabelRevLimit1.TabIndex = 6
         Me.LabelRevLimit1.Text = "Rev limit 1"
         '
         'RevLimit1
@@ -123,14 +141,14 @@ Partial Class Form1
         Me.RevLimit1.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
         Me.RevLimit1.Name = "RevLimit1"
         Me.RevLimit1.Size = New System.Drawing.Size(70, 20)
-        Me.RevLimit1.TabIndex = 5
+        Me.RevLimit1.TabIndex = 7
         '
         'LabelRevLimit2
         '
         Me.LabelRevLimit2.AutoSize = True
         Me.LabelRevLimit2.Location = New System.Drawing.Point(12, 100)
         Me.LabelRevLimit2.Name = "LabelRevLimit2"
-        Me.LabelRevLimit2.TabIndex = 6
+        Me.LabelRevLimit2.TabIndex = 8
         Me.LabelRevLimit2.Text = "Rev limit 2"
         '
         'RevLimit2
@@ -139,14 +157,14 @@ Partial Class Form1
         Me.RevLimit2.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
         Me.RevLimit2.Name = "RevLimit2"
         Me.RevLimit2.Size = New System.Drawing.Size(70, 20)
-        Me.RevLimit2.TabIndex = 7
+        Me.RevLimit2.TabIndex = 9
         '
         'LabelDelayComp
         '
         Me.LabelDelayComp.AutoSize = True
         Me.LabelDelayComp.Location = New System.Drawing.Point(12, 126)
         Me.LabelDelayComp.Name = "LabelDelayComp"
-        Me.LabelDelayComp.TabIndex = 8
+        Me.LabelDelayComp.TabIndex = 10
         Me.LabelDelayComp.Text = "Delay comp."
         '
         'DelayComp
@@ -155,14 +173,14 @@ Partial Class Form1
         Me.DelayComp.Maximum = New Decimal(New Integer() {255, 0, 0, 0})
         Me.DelayComp.Name = "DelayComp"
         Me.DelayComp.Size = New System.Drawing.Size(70, 20)
-        Me.DelayComp.TabIndex = 9
+        Me.DelayComp.TabIndex = 11
         '
         'LabelSelectedIgnitionMap
         '
         Me.LabelSelectedIgnitionMap.AutoSize = True
         Me.LabelSelectedIgnitionMap.Location = New System.Drawing.Point(12, 152)
         Me.LabelSelectedIgnitionMap.Name = "LabelSelectedIgnitionMap"
-        Me.LabelSelectedIgnitionMap.TabIndex = 10
+        Me.LabelSelectedIgnitionMap.TabIndex = 12
         Me.LabelSelectedIgnitionMap.Text = "Selected map"
         '
         'SelectedIgnitionMap
@@ -171,14 +189,14 @@ Partial Class Form1
         Me.SelectedIgnitionMap.Maximum = New Decimal(New Integer() {255, 0, 0, 0})
         Me.SelectedIgnitionMap.Name = "SelectedIgnitionMap"
         Me.SelectedIgnitionMap.Size = New System.Drawing.Size(70, 20)
-        Me.SelectedIgnitionMap.TabIndex = 11
+        Me.SelectedIgnitionMap.TabIndex = 13
         '
         'LabelNrIgnPointsMap1
         '
         Me.LabelNrIgnPointsMap1.AutoSize = True
         Me.LabelNrIgnPointsMap1.Location = New System.Drawing.Point(12, 178)
         Me.LabelNrIgnPointsMap1.Name = "LabelNrIgnPointsMap1"
-        Me.LabelNrIgnPointsMap1.TabIndex = 12
+        Me.LabelNrIgnPointsMap1.TabIndex = 14
         Me.LabelNrIgnPointsMap1.Text = "Map 1 points"
         '
         'NrIgnPointsMap1
@@ -188,7 +206,7 @@ Partial Class Form1
         Me.NrIgnPointsMap1.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.NrIgnPointsMap1.Name = "NrIgnPointsMap1"
         Me.NrIgnPointsMap1.Size = New System.Drawing.Size(70, 20)
-        Me.NrIgnPointsMap1.TabIndex = 13
+        Me.NrIgnPointsMap1.TabIndex = 15
         Me.NrIgnPointsMap1.Value = New Decimal(New Integer() {1, 0, 0, 0})
         '
         'LabelNrIgnPointsMap2
@@ -196,7 +214,7 @@ Partial Class Form1
         Me.LabelNrIgnPointsMap2.AutoSize = True
         Me.LabelNrIgnPointsMap2.Location = New System.Drawing.Point(12, 204)
         Me.LabelNrIgnPointsMap2.Name = "LabelNrIgnPointsMap2"
-        Me.LabelNrIgnPointsMap2.TabIndex = 14
+        Me.LabelNrIgnPointsMap2.TabIndex = 16
         Me.LabelNrIgnPointsMap2.Text = "Map 2 points"
         '
         'NrIgnPointsMap2
@@ -206,7 +224,7 @@ Partial Class Form1
         Me.NrIgnPointsMap2.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.NrIgnPointsMap2.Name = "NrIgnPointsMap2"
         Me.NrIgnPointsMap2.Size = New System.Drawing.Size(70, 20)
-        Me.NrIgnPointsMap2.TabIndex = 15
+        Me.NrIgnPointsMap2.TabIndex = 17
         Me.NrIgnPointsMap2.Value = New Decimal(New Integer() {1, 0, 0, 0})
         '
         'LabelAdvance1
@@ -214,7 +232,7 @@ Partial Class Form1
         Me.LabelAdvance1.AutoSize = True
         Me.LabelAdvance1.Location = New System.Drawing.Point(220, 48)
         Me.LabelAdvance1.Name = "LabelAdvance1"
-        Me.LabelAdvance1.TabIndex = 16
+        Me.LabelAdvance1.TabIndex = 18
         Me.LabelAdvance1.Text = "Advance 1"
         '
         'Advance1
@@ -225,7 +243,7 @@ Partial Class Form1
         Me.Advance1.Minimum = New Decimal(New Integer() {128, 0, 0, -2147418112})
         Me.Advance1.Name = "Advance1"
         Me.Advance1.Size = New System.Drawing.Size(70, 20)
-        Me.Advance1.TabIndex = 17
+        Me.Advance1.TabIndex = 19
         Me.Advance1.Value = New Decimal(New Integer() {128, 0, 0, -2147418112})
         '
         'LabelAdvance2
@@ -233,7 +251,7 @@ Partial Class Form1
         Me.LabelAdvance2.AutoSize = True
         Me.LabelAdvance2.Location = New System.Drawing.Point(220, 74)
         Me.LabelAdvance2.Name = "LabelAdvance2"
-        Me.LabelAdvance2.TabIndex = 18
+        Me.LabelAdvance2.TabIndex = 20
         Me.LabelAdvance2.Text = "Advance 2"
         '
         'Advance2
@@ -244,7 +262,7 @@ Partial Class Form1
         Me.Advance2.Minimum = New Decimal(New Integer() {128, 0, 0, -2147418112})
         Me.Advance2.Name = "Advance2"
         Me.Advance2.Size = New System.Drawing.Size(70, 20)
-        Me.Advance2.TabIndex = 19
+        Me.Advance2.TabIndex = 21
         Me.Advance2.Value = New Decimal(New Integer() {128, 0, 0, -2147418112})
         '
         'LabelKillTime
@@ -252,7 +270,7 @@ Partial Class Form1
         Me.LabelKillTime.AutoSize = True
         Me.LabelKillTime.Location = New System.Drawing.Point(220, 100)
         Me.LabelKillTime.Name = "LabelKillTime"
-        Me.LabelKillTime.TabIndex = 20
+        Me.LabelKillTime.TabIndex = 22
         Me.LabelKillTime.Text = "Shift kill"
         '
         'KillTime
@@ -261,14 +279,14 @@ Partial Class Form1
         Me.KillTime.Maximum = New Decimal(New Integer() {255, 0, 0, 0})
         Me.KillTime.Name = "KillTime"
         Me.KillTime.Size = New System.Drawing.Size(70, 20)
-        Me.KillTime.TabIndex = 21
+        Me.KillTime.TabIndex = 23
         '
         'LabelMinStartingRpm
         '
         Me.LabelMinStartingRpm.AutoSize = True
         Me.LabelMinStartingRpm.Location = New System.Drawing.Point(220, 126)
         Me.LabelMinStartingRpm.Name = "LabelMinStartingRpm"
-        Me.LabelMinStartingRpm.TabIndex = 22
+        Me.LabelMinStartingRpm.TabIndex = 24
         Me.LabelMinStartingRpm.Text = "Min. starting rpm"
         '
         'MinStartingRpm
@@ -277,14 +295,14 @@ Partial Class Form1
         Me.MinStartingRpm.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
         Me.MinStartingRpm.Name = "MinStartingRpm"
         Me.MinStartingRpm.Size = New System.Drawing.Size(70, 20)
-        Me.MinStartingRpm.TabIndex = 23
+        Me.MinStartingRpm.TabIndex = 25
         '
         'LabelNrRevsWithoutIgn
         '
         Me.LabelNrRevsWithoutIgn.AutoSize = True
         Me.LabelNrRevsWithoutIgn.Location = New System.Drawing.Point(220, 152)
         Me.LabelNrRevsWithoutIgn.Name = "LabelNrRevsWithoutIgn"
-        Me.LabelNrRevsWithoutIgn.TabIndex = 24
+        Me.LabelNrRevsWithoutIgn.TabIndex = 26
         Me.LabelNrRevsWithoutIgn.Text = "Revs without ign."
         '
         'NrRevsWithoutIgn
@@ -293,14 +311,14 @@ Partial Class Form1
         Me.NrRevsWithoutIgn.Maximum = New Decimal(New Integer() {255, 0, 0, 0})
         Me.NrRevsWithoutIgn.Name = "NrRevsWithoutIgn"
         Me.NrRevsWithoutIgn.Size = New System.Drawing.Size(70, 20)
-        Me.NrRevsWithoutIgn.TabIndex = 25
+        Me.NrRevsWithoutIgn.TabIndex = 27
         '
         'LabelTrigMode
         '
         Me.LabelTrigMode.AutoSize = True
         Me.LabelTrigMode.Location = New System.Drawing.Point(220, 178)
         Me.LabelTrigMode.Name = "LabelTrigMode"
-        Me.LabelTrigMode.TabIndex = 26
+        Me.LabelTrigMode.TabIndex = 28
         Me.LabelTrigMode.Text = "Trigger mode"
         '
         'TrigMode
@@ -309,14 +327,14 @@ Partial Class Form1
         Me.TrigMode.Maximum = New Decimal(New Integer() {255, 0, 0, 0})
         Me.TrigMode.Name = "TrigMode"
         Me.TrigMode.Size = New System.Drawing.Size(70, 20)
-        Me.TrigMode.TabIndex = 27
+        Me.TrigMode.TabIndex = 29
         '
         'LabelShiftLight
         '
         Me.LabelShiftLight.AutoSize = True
         Me.LabelShiftLight.Location = New System.Drawing.Point(220, 204)
         Me.LabelShiftLight.Name = "LabelShiftLight"
-        Me.LabelShiftLight.TabIndex = 28
+        Me.LabelShiftLight.TabIndex = 30
         Me.LabelShiftLight.Text = "Shift light rpm"
         '
         'ShiftLight
@@ -325,14 +343,14 @@ Partial Class Form1
         Me.ShiftLight.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
         Me.ShiftLight.Name = "ShiftLight"
         Me.ShiftLight.Size = New System.Drawing.Size(70, 20)
-        Me.ShiftLight.TabIndex = 29
+        Me.ShiftLight.TabIndex = 31
         '
         'MapSwitch
         '
         Me.MapSwitch.AutoSize = True
         Me.MapSwitch.Location = New System.Drawing.Point(430, 45)
         Me.MapSwitch.Name = "MapSwitch"
-        Me.MapSwitch.TabIndex = 30
+        Me.MapSwitch.TabIndex = 32
         Me.MapSwitch.Text = "Map switch"
         Me.MapSwitch.UseVisualStyleBackColor = True
         '
@@ -341,7 +359,7 @@ Partial Class Form1
         Me.InvertPickupPolarity.AutoSize = True
         Me.InvertPickupPolarity.Location = New System.Drawing.Point(430, 71)
         Me.InvertPickupPolarity.Name = "InvertPickupPolarity"
-        Me.InvertPickupPolarity.TabIndex = 31
+        Me.InvertPickupPolarity.TabIndex = 33
         Me.InvertPickupPolarity.Text = "Invert pickup polarity"
         Me.InvertPickupPolarity.UseVisualStyleBackColor = True
         '
@@ -350,16 +368,25 @@ Partial Class Form1
         Me.HighLevelStop.AutoSize = True
         Me.HighLevelStop.Location = New System.Drawing.Point(430, 97)
         Me.HighLevelStop.Name = "HighLevelStop"
-        Me.HighLevelStop.TabIndex = 32
+        Me.HighLevelStop.TabIndex = 34
         Me.HighLevelStop.Text = "High level stop"
         Me.HighLevelStop.UseVisualStyleBackColor = True
+        '
+        'ButtonConnect
+        '
+        Me.ButtonConnect.Location = New System.Drawing.Point(210, 11)
+        Me.ButtonConnect.Name = "ButtonConnect"
+        Me.ButtonConnect.Size = New System.Drawing.Size(75, 23)
+        Me.ButtonConnect.TabIndex = 35
+        Me.ButtonConnect.Text = "Connect"
+        Me.ButtonConnect.UseVisualStyleBackColor = True
         '
         'LabelMapRow1
         '
         Me.LabelMapRow1.AutoSize = True
         Me.LabelMapRow1.Location = New System.Drawing.Point(12, 243)
         Me.LabelMapRow1.Name = "LabelMapRow1"
-        Me.LabelMapRow1.TabIndex = 33
+        Me.LabelMapRow1.TabIndex = 36
         Me.LabelMapRow1.Text = "Map 1 angle"
         '
         'LabelMapRow2
@@ -367,7 +394,7 @@ Partial Class Form1
         Me.LabelMapRow2.AutoSize = True
         Me.LabelMapRow2.Location = New System.Drawing.Point(12, 269)
         Me.LabelMapRow2.Name = "LabelMapRow2"
-        Me.LabelMapRow2.TabIndex = 34
+        Me.LabelMapRow2.TabIndex = 37
         Me.LabelMapRow2.Text = "Map 1 rpm"
         '
         'LabelMapRow3
@@ -375,7 +402,7 @@ Partial Class Form1
         Me.LabelMapRow3.AutoSize = True
         Me.LabelMapRow3.Location = New System.Drawing.Point(12, 303)
         Me.LabelMapRow3.Name = "LabelMapRow3"
-        Me.LabelMapRow3.TabIndex = 35
+        Me.LabelMapRow3.TabIndex = 38
         Me.LabelMapRow3.Text = "Map 2 angle"
         '
         'LabelMapRow4
@@ -383,7 +410,7 @@ Partial Class Form1
         Me.LabelMapRow4.AutoSize = True
         Me.LabelMapRow4.Location = New System.Drawing.Point(12, 329)
         Me.LabelMapRow4.Name = "LabelMapRow4"
-        Me.LabelMapRow4.TabIndex = 36
+        Me.LabelMapRow4.TabIndex = 39
         Me.LabelMapRow4.Text = "Map 2 rpm"
         '
         'Form1
@@ -395,6 +422,7 @@ Partial Class Form1
         Me.Controls.Add(Me.LabelMapRow3)
         Me.Controls.Add(Me.LabelMapRow2)
         Me.Controls.Add(Me.LabelMapRow1)
+        Me.Controls.Add(Me.ButtonConnect)
         Me.Controls.Add(Me.HighLevelStop)
         Me.Controls.Add(Me.InvertPickupPolarity)
         Me.Controls.Add(Me.MapSwitch)
@@ -428,6 +456,8 @@ Partial Class Form1
         Me.Controls.Add(Me.LabelStaticAngle)
         Me.Controls.Add(Me.LabelDescription)
         Me.Controls.Add(Me.LabelDevice)
+        Me.Controls.Add(Me.ComboBoxPort)
+        Me.Controls.Add(Me.LabelPort)
         Me.Name = "Form1"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "DalveLin"
@@ -449,6 +479,8 @@ Partial Class Form1
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents LabelPort As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxPort As System.Windows.Forms.ComboBox
     Friend WithEvents LabelDevice As System.Windows.Forms.Label
     Friend WithEvents LabelDescription As System.Windows.Forms.Label
     Friend WithEvents LabelStaticAngle As System.Windows.Forms.Label
@@ -482,6 +514,7 @@ Partial Class Form1
     Friend WithEvents MapSwitch As System.Windows.Forms.CheckBox
     Friend WithEvents InvertPickupPolarity As System.Windows.Forms.CheckBox
     Friend WithEvents HighLevelStop As System.Windows.Forms.CheckBox
+    Friend WithEvents ButtonConnect As System.Windows.Forms.Button
     Friend WithEvents LabelMapRow1 As System.Windows.Forms.Label
     Friend WithEvents LabelMapRow2 As System.Windows.Forms.Label
     Friend WithEvents LabelMapRow3 As System.Windows.Forms.Label

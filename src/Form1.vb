@@ -10,13 +10,33 @@ Public Class Form1
     Public Ign2Rpm As New ClassDrawIgnMap(Me, 326, 0, 65535)
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ComboBoxPort.Items.AddRange(SerialPort.GetPortNames())
         EnableAllFunctions(False)
+    End Sub
+
+    ' connects to the board and asks for its login; when connected, disconnects
+    Private Sub ButtonConnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonConnect.Click
+        If avrConnectStatus = 1 Then
+            avrPort.Close()
+            EnableAllFunctions(False)
+            avrConnectStatus = 0
+            Exit Sub
+        End If
+
+        AVR_OpenPort(ComboBoxPort.Text)
+        If comErr = 0 Then AvrUsername = AVR_Request("U", "*")
+        If comErr = 0 Then AvrPassword = AVR_Request("P", "*")
+        If comErr = 1 Then
+            MsgBox("Communication error!", 0, "Error!")
+            Exit Sub
+        End If
+        FormUsernamePassword.Show()
     End Sub
 
     ' turns the calibration controls and the board's buttons on or off
     Public Sub EnableAllFunctions(ByVal enable As Boolean)
         For Each ctl As Control In Controls
-            If Not TypeOf ctl Is Label Then ctl.Enabled = enable
+            If Not (TypeOf ctl Is Label Or ctl Is ComboBoxPort Or ctl Is ButtonConnect) Then ctl.Enabled = enable
         Next
     End Sub
 

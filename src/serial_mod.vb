@@ -14,9 +14,10 @@ Module serial_mod
     ' a reply of one byte in hex
     Private Const HEX_BYTE As String = "[0-9A-F][0-9A-F]"
 
-    ' opens the board's port; comErr = 1 when it can't be opened
+    ' opens the board's port, closing it first if it is open; comErr = 1 when it can't be opened
     Public Sub AVR_OpenPort(ByVal portName As String)
         Try
+            avrPort.Close()
             avrPort.PortName = portName
             avrPort.ReadTimeout = 1000
             avrPort.NewLine = vbCr
