@@ -5,7 +5,7 @@ Public Class ClassDrawIgnMap
 
     Public Sub New(ByVal frm As Form, ByVal top As Integer, ByVal decimals As Integer, ByVal maximum As Decimal)
         For i As Integer = 1 To Form1.NrOfControls
-            points(i) = New NumericUpDown()
+            points(i) = New ClassNumericUpDown()
             points(i).Location = New Point(80 + (i - 1) * 48, top)
             points(i).Size = New Size(46, 20)
             points(i).DecimalPlaces = decimals

@@ -27,37 +27,39 @@ Partial Class Form1
         Me.LabelDevice = New System.Windows.Forms.Label()
         Me.LabelDescription = New System.Windows.Forms.Label()
         Me.LabelStaticAngle = New System.Windows.Forms.Label()
-        Me.StaticAngle = New System.Windows.Forms.NumericUpDown()
+        Me.StaticAngle = New DalveLin.ClassNumericUpDown()
         Me.LabelRevLimit1 = New System.Windows.Forms.Label()
-        Me.RevLimit1 = New System.Windows.Forms.NumericUpDown()
+        Me.RevLimit1 = New DalveLin.ClassNumericUpDown()
         Me.LabelRevLimit2 = New System.Windows.Forms.Label()
-        Me.RevLimit2 = New System.Windows.Forms.NumericUpDown()
+        Me.RevLimit2 = New DalveLin.ClassNumericUpDown()
         Me.LabelDelayComp = New System.Windows.Forms.Label()
-        Me.DelayComp = New System.Windows.Forms.NumericUpDown()
+        Me.DelayComp = New DalveLin.ClassNumericUpDown()
         Me.LabelSelectedIgnitionMap = New System.Windows.Forms.Label()
-        Me.SelectedIgnitionMap = New System.Windows.Forms.NumericUpDown()
+        Me.SelectedIgnitionMap = New DalveLin.ClassNumericUpDown()
         Me.LabelNrIgnPointsMap1 = New System.Windows.Forms.Label()
-        Me.NrIgnPointsMap1 = New System.Windows.Forms.NumericUpDown()
+        Me.NrIgnPointsMap1 = New DalveLin.ClassNumericUpDown()
         Me.LabelNrIgnPointsMap2 = New System.Windows.Forms.Label()
-        Me.NrIgnPointsMap2 = New System.Windows.Forms.NumericUpDown()
+        Me.NrIgnPointsMap2 = New DalveLin.ClassNumericUpDown()
         Me.LabelAdvance1 = New System.Windows.Forms.Label()
-        Me.Advance1 = New System.Windows.Forms.NumericUpDown()
+        Me.Advance1 = New DalveLin.ClassNumericUpDown()
         Me.LabelAdvance2 = New System.Windows.Forms.Label()
-        Me.Advance2 = New System.Windows.Forms.NumericUpDown()
+        Me.Advance2 = New DalveLin.ClassNumericUpDown()
         Me.LabelKillTime = New System.Windows.Forms.Label()
-        Me.KillTime = New System.Windows.Forms.NumericUpDown()
+        Me.KillTime = New DalveLin.ClassNumericUpDown()
         Me.LabelMinStartingRpm = New System.Windows.Forms.Label()
-        Me.MinStartingRpm = New System.Windows.Forms.NumericUpDown()
+        Me.MinStartingRpm = New DalveLin.ClassNumericUpDown()
         Me.LabelNrRevsWithoutIgn = New System.Windows.Forms.Label()
-        Me.NrRevsWithoutIgn = New System.Windows.Forms.NumericUpDown()
+        Me.NrRevsWithoutIgn = New DalveLin.ClassNumericUpDown()
         Me.LabelTrigMode = New System.Windows.Forms.Label()
-        Me.TrigMode = New System.Windows.Forms.NumericUpDown()
+        Me.TrigMode = New DalveLin.ClassNumericUpDown()
         Me.LabelShiftLight = New System.Windows.Forms.Label()
-        Me.ShiftLight = New System.Windows.Forms.NumericUpDown()
+        Me.ShiftLight = New DalveLin.ClassNumericUpDown()
         Me.MapSwitch = New System.Windows.Forms.CheckBox()
         Me.InvertPickupPolarity = New System.Windows.Forms.CheckBox()
         Me.HighLevelStop = New System.Windows.Forms.CheckBox()
         Me.ButtonConnect = New System.Windows.Forms.Button()
+        Me.ButtonRead = New System.Windows.Forms.Button()
+        Me.ButtonWrite = New System.Windows.Forms.Button()
         Me.LabelMapRow1 = New System.Windows.Forms.Label()
         Me.LabelMapRow2 = New System.Windows.Forms.Label()
         Me.LabelMapRow3 = New System.Windows.Forms.Label()
@@ -381,12 +383,30 @@ Partial Class Form1
         Me.ButtonConnect.Text = "Connect"
         Me.ButtonConnect.UseVisualStyleBackColor = True
         '
+        'ButtonRead
+        '
+        Me.ButtonRead.Location = New System.Drawing.Point(620, 45)
+        Me.ButtonRead.Name = "ButtonRead"
+        Me.ButtonRead.Size = New System.Drawing.Size(75, 23)
+        Me.ButtonRead.TabIndex = 36
+        Me.ButtonRead.Text = "Read"
+        Me.ButtonRead.UseVisualStyleBackColor = True
+        '
+        'ButtonWrite
+        '
+        Me.ButtonWrite.Location = New System.Drawing.Point(620, 71)
+        Me.ButtonWrite.Name = "ButtonWrite"
+        Me.ButtonWrite.Size = New System.Drawing.Size(75, 23)
+        Me.ButtonWrite.TabIndex = 37
+        Me.ButtonWrite.Text = "Write"
+        Me.ButtonWrite.UseVisualStyleBackColor = True
+        '
         'LabelMapRow1
         '
         Me.LabelMapRow1.AutoSize = True
         Me.LabelMapRow1.Location = New System.Drawing.Point(12, 243)
         Me.LabelMapRow1.Name = "LabelMapRow1"
-        Me.LabelMapRow1.TabIndex = 36
+        Me.LabelMapRow1.TabIndex = 38
         Me.LabelMapRow1.Text = "Map 1 angle"
         '
         'LabelMapRow2
@@ -394,7 +414,7 @@ Partial Class Form1
         Me.LabelMapRow2.AutoSize = True
         Me.LabelMapRow2.Location = New System.Drawing.Point(12, 269)
         Me.LabelMapRow2.Name = "LabelMapRow2"
-        Me.LabelMapRow2.TabIndex = 37
+        Me.LabelMapRow2.TabIndex = 39
         Me.LabelMapRow2.Text = "Map 1 rpm"
         '
         'LabelMapRow3
@@ -402,7 +422,7 @@ Partial Class Form1
         Me.LabelMapRow3.AutoSize = True
         Me.LabelMapRow3.Location = New System.Drawing.Point(12, 303)
         Me.LabelMapRow3.Name = "LabelMapRow3"
-        Me.LabelMapRow3.TabIndex = 38
+        Me.LabelMapRow3.TabIndex = 40
         Me.LabelMapRow3.Text = "Map 2 angle"
         '
         'LabelMapRow4
@@ -410,7 +430,7 @@ Partial Class Form1
         Me.LabelMapRow4.AutoSize = True
         Me.LabelMapRow4.Location = New System.Drawing.Point(12, 329)
         Me.LabelMapRow4.Name = "LabelMapRow4"
-        Me.LabelMapRow4.TabIndex = 39
+        Me.LabelMapRow4.TabIndex = 41
         Me.LabelMapRow4.Text = "Map 2 rpm"
         '
         'Form1
@@ -422,6 +442,8 @@ Partial Class Form1
         Me.Controls.Add(Me.LabelMapRow3)
         Me.Controls.Add(Me.LabelMapRow2)
         Me.Controls.Add(Me.LabelMapRow1)
+        Me.Controls.Add(Me.ButtonWrite)
+        Me.Controls.Add(Me.ButtonRead)
         Me.Controls.Add(Me.ButtonConnect)
         Me.Controls.Add(Me.HighLevelStop)
         Me.Controls.Add(Me.InvertPickupPolarity)
@@ -484,37 +506,39 @@ Partial Class Form1
     Friend WithEvents LabelDevice As System.Windows.Forms.Label
     Friend WithEvents LabelDescription As System.Windows.Forms.Label
     Friend WithEvents LabelStaticAngle As System.Windows.Forms.Label
-    Friend WithEvents StaticAngle As System.Windows.Forms.NumericUpDown
+    Friend WithEvents StaticAngle As DalveLin.ClassNumericUpDown
     Friend WithEvents LabelRevLimit1 As System.Windows.Forms.Label
-    Friend WithEvents RevLimit1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents RevLimit1 As DalveLin.ClassNumericUpDown
     Friend WithEvents LabelRevLimit2 As System.Windows.Forms.Label
-    Friend WithEvents RevLimit2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents RevLimit2 As DalveLin.ClassNumericUpDown
     Friend WithEvents LabelDelayComp As System.Windows.Forms.Label
-    Friend WithEvents DelayComp As System.Windows.Forms.NumericUpDown
+    Friend WithEvents DelayComp As DalveLin.ClassNumericUpDown
     Friend WithEvents LabelSelectedIgnitionMap As System.Windows.Forms.Label
-    Friend WithEvents SelectedIgnitionMap As System.Windows.Forms.NumericUpDown
+    Friend WithEvents SelectedIgnitionMap As DalveLin.ClassNumericUpDown
     Friend WithEvents LabelNrIgnPointsMap1 As System.Windows.Forms.Label
-    Friend WithEvents NrIgnPointsMap1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NrIgnPointsMap1 As DalveLin.ClassNumericUpDown
     Friend WithEvents LabelNrIgnPointsMap2 As System.Windows.Forms.Label
-    Friend WithEvents NrIgnPointsMap2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NrIgnPointsMap2 As DalveLin.ClassNumericUpDown
     Friend WithEvents LabelAdvance1 As System.Windows.Forms.Label
-    Friend WithEvents Advance1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Advance1 As DalveLin.ClassNumericUpDown
     Friend WithEvents LabelAdvance2 As System.Windows.Forms.Label
-    Friend WithEvents Advance2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Advance2 As DalveLin.ClassNumericUpDown
     Friend WithEvents LabelKillTime As System.Windows.Forms.Label
-    Friend WithEvents KillTime As System.Windows.Forms.NumericUpDown
+    Friend WithEvents KillTime As DalveLin.ClassNumericUpDown
     Friend WithEvents LabelMinStartingRpm As System.Windows.Forms.Label
-    Friend WithEvents MinStartingRpm As System.Windows.Forms.NumericUpDown
+    Friend WithEvents MinStartingRpm As DalveLin.ClassNumericUpDown
     Friend WithEvents LabelNrRevsWithoutIgn As System.Windows.Forms.Label
-    Friend WithEvents NrRevsWithoutIgn As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NrRevsWithoutIgn As DalveLin.ClassNumericUpDown
     Friend WithEvents LabelTrigMode As System.Windows.Forms.Label
-    Friend WithEvents TrigMode As System.Windows.Forms.NumericUpDown
+    Friend WithEvents TrigMode As DalveLin.ClassNumericUpDown
     Friend WithEvents LabelShiftLight As System.Windows.Forms.Label
-    Friend WithEvents ShiftLight As System.Windows.Forms.NumericUpDown
+    Friend WithEvents ShiftLight As DalveLin.ClassNumericUpDown
     Friend WithEvents MapSwitch As System.Windows.Forms.CheckBox
     Friend WithEvents InvertPickupPolarity As System.Windows.Forms.CheckBox
     Friend WithEvents HighLevelStop As System.Windows.Forms.CheckBox
     Friend WithEvents ButtonConnect As System.Windows.Forms.Button
+    Friend WithEvents ButtonRead As System.Windows.Forms.Button
+    Friend WithEvents ButtonWrite As System.Windows.Forms.Button
     Friend WithEvents LabelMapRow1 As System.Windows.Forms.Label
     Friend WithEvents LabelMapRow2 As System.Windows.Forms.Label
     Friend WithEvents LabelMapRow3 As System.Windows.Forms.Label

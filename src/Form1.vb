@@ -33,6 +33,47 @@ Public Class Form1
         FormUsernamePassword.Show()
     End Sub
 
+    ' reads the calibration from the board into the window
+    Private Sub ButtonRead_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonRead.Click
+        Dim dataString As String = ""
+
+        AVR_SetAddress(0)
+        For i As Integer = 1 To LAST_AVR_ADDR
+            If comErr = 1 Then Exit For
+            dataString = dataString & ConvertDecToStr(AVR_ReadEeprom())
+        Next
+        If comErr = 1 Then
+            MsgBox("Communication error!", 0, "Error!")
+            Exit Sub
+        End If
+
+        avrEepDataString = dataString
+        ShowCalibration(avrEepDataString)
+    End Sub
+
+    ' writes the window's calibration to the board, byte by byte from address 0
+    Private Sub ButtonWrite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonWrite.Click
+        If ControlRpmPointsMap1() = 1 Then
+            MsgBox("The rpm points of map 1 must rise!", 0, "Error!")
+            Exit Sub
+        End If
+        If ControlRpmPointsMap2() = 1 Then
+            MsgBox("The rpm points of map 2 must rise!", 0, "Error!")
+            Exit Sub
+        End If
+
+        ' a shorter string means the collection failed, and has been reported
+        avrEepDataString = CollectCalibration()
+        If avrEepDataString.Length <> LAST_AVR_ADDR * 2 Then Exit Sub
+
+        AVR_SetAddress(0)
+        For i As Integer = 0 To LAST_AVR_ADDR - 1
+            If comErr = 1 Then Exit For
+            AVR_WriteEeprom(ConvertStrToDec(avrEepDataString.Substring(i * 2, 2)))
+        Next
+        If comErr = 1 Then MsgBox("Communication error!", 0, "Error!")
+    End Sub
+
     ' turns the calibration controls and the board's buttons on or off
     Public Sub EnableAllFunctions(ByVal enable As Boolean)
         For Each ctl As Control In Controls

@@ -56,6 +56,11 @@ Module serial_mod
         Return ConvertStrToDec(reply)
     End Function
 
+    ' writes the EEPROM byte at the address pointer; the pointer moves on by one
+    Public Sub AVR_WriteEeprom(ByVal value As Byte)
+        AVR_Request("W" & ConvertDecToStr(value), "K")
+    End Sub
+
     ' reads the live-data byte at the address pointer, as the board's hex text
     Public Function Avr_ReadData() As String
         Return AVR_Request("D", HEX_BYTE)
