@@ -60,6 +60,7 @@ Partial Class Form1
         Me.ButtonConnect = New System.Windows.Forms.Button()
         Me.ButtonRead = New System.Windows.Forms.Button()
         Me.ButtonWrite = New System.Windows.Forms.Button()
+        Me.ButtonCoilTest = New System.Windows.Forms.Button()
         Me.LabelMapRow1 = New System.Windows.Forms.Label()
         Me.LabelMapRow2 = New System.Windows.Forms.Label()
         Me.LabelMapRow3 = New System.Windows.Forms.Label()
@@ -401,12 +402,21 @@ Partial Class Form1
         Me.ButtonWrite.Text = "Write"
         Me.ButtonWrite.UseVisualStyleBackColor = True
         '
+        'ButtonCoilTest
+        '
+        Me.ButtonCoilTest.Location = New System.Drawing.Point(620, 97)
+        Me.ButtonCoilTest.Name = "ButtonCoilTest"
+        Me.ButtonCoilTest.Size = New System.Drawing.Size(75, 23)
+        Me.ButtonCoilTest.TabIndex = 38
+        Me.ButtonCoilTest.Text = "Coil test"
+        Me.ButtonCoilTest.UseVisualStyleBackColor = True
+        '
         'LabelMapRow1
         '
         Me.LabelMapRow1.AutoSize = True
         Me.LabelMapRow1.Location = New System.Drawing.Point(12, 243)
         Me.LabelMapRow1.Name = "LabelMapRow1"
-        Me.LabelMapRow1.TabIndex = 38
+        Me.LabelMapRow1.TabIndex = 39
         Me.LabelMapRow1.Text = "Map 1 angle"
         '
         'LabelMapRow2
@@ -414,7 +424,7 @@ Partial Class Form1
         Me.LabelMapRow2.AutoSize = True
         Me.LabelMapRow2.Location = New System.Drawing.Point(12, 269)
         Me.LabelMapRow2.Name = "LabelMapRow2"
-        Me.LabelMapRow2.TabIndex = 39
+        Me.LabelMapRow2.TabIndex = 40
         Me.LabelMapRow2.Text = "Map 1 rpm"
         '
         'LabelMapRow3
@@ -422,7 +432,7 @@ Partial Class Form1
         Me.LabelMapRow3.AutoSize = True
         Me.LabelMapRow3.Location = New System.Drawing.Point(12, 303)
         Me.LabelMapRow3.Name = "LabelMapRow3"
-        Me.LabelMapRow3.TabIndex = 40
+        Me.LabelMapRow3.TabIndex = 41
         Me.LabelMapRow3.Text = "Map 2 angle"
         '
         'LabelMapRow4
@@ -430,7 +440,7 @@ Partial Class Form1
         Me.LabelMapRow4.AutoSize = True
         Me.LabelMapRow4.Location = New System.Drawing.Point(12, 329)
         Me.LabelMapRow4.Name = "LabelMapRow4"
-        Me.LabelMapRow4.TabIndex = 41
+        Me.LabelMapRow4.TabIndex = 42
         Me.LabelMapRow4.Text = "Map 2 rpm"
         '
         'Form1
@@ -442,6 +452,7 @@ Partial Class Form1
         Me.Controls.Add(Me.LabelMapRow3)
         Me.Controls.Add(Me.LabelMapRow2)
         Me.Controls.Add(Me.LabelMapRow1)
+        Me.Controls.Add(Me.ButtonCoilTest)
         Me.Controls.Add(Me.ButtonWrite)
         Me.Controls.Add(Me.ButtonRead)
         Me.Controls.Add(Me.ButtonConnect)
@@ -539,6 +550,7 @@ Partial Class Form1
     Friend WithEvents ButtonConnect As System.Windows.Forms.Button
     Friend WithEvents ButtonRead As System.Windows.Forms.Button
     Friend WithEvents ButtonWrite As System.Windows.Forms.Button
+    Friend WithEvents ButtonCoilTest As System.Windows.Forms.Button
     Friend WithEvents LabelMapRow1 As System.Windows.Forms.Label
     Friend WithEvents LabelMapRow2 As System.Windows.Forms.Label
     Friend WithEvents LabelMapRow3 As System.Windows.Forms.Label

@@ -74,6 +74,11 @@ Public Class Form1
         If comErr = 1 Then MsgBox("Communication error!", 0, "Error!")
     End Sub
 
+    ' runs the ignition coil test
+    Private Sub ButtonCoilTest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCoilTest.Click
+        FormIgnCoilTest.Show()
+    End Sub
+
     ' turns the calibration controls and the board's buttons on or off
     Public Sub EnableAllFunctions(ByVal enable As Boolean)
         For Each ctl As Control In Controls

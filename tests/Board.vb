@@ -42,8 +42,18 @@ Public Class Board
         MyProject.Forms.FormUsernamePassword.ButtonOk.PerformClick()
     End Sub
 
+    ' lets the program's forms handle their events (their timers among them) until the timer stops
+    Public Sub WaitForTimer(ByVal timer As Timer)
+        Dim until As Date = Date.Now.AddSeconds(5)
+        Do While timer.Enabled And Date.Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         MyProject.Forms.FormUsernamePassword = Nothing
+        MyProject.Forms.FormIgnCoilTest = Nothing
         MyProject.Forms.Form1 = Nothing
         avrPort.Close()
         avrConnectStatus = 0
