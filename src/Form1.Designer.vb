@@ -61,6 +61,8 @@ Partial Class Form1
         Me.ButtonRead = New System.Windows.Forms.Button()
         Me.ButtonWrite = New System.Windows.Forms.Button()
         Me.ButtonCoilTest = New System.Windows.Forms.Button()
+        Me.ButtonPvOpen = New System.Windows.Forms.Button()
+        Me.ButtonPvClose = New System.Windows.Forms.Button()
         Me.LabelMapRow1 = New System.Windows.Forms.Label()
         Me.LabelMapRow2 = New System.Windows.Forms.Label()
         Me.LabelMapRow3 = New System.Windows.Forms.Label()
@@ -411,12 +413,30 @@ Partial Class Form1
         Me.ButtonCoilTest.Text = "Coil test"
         Me.ButtonCoilTest.UseVisualStyleBackColor = True
         '
+        'ButtonPvOpen
+        '
+        Me.ButtonPvOpen.Location = New System.Drawing.Point(620, 123)
+        Me.ButtonPvOpen.Name = "ButtonPvOpen"
+        Me.ButtonPvOpen.Size = New System.Drawing.Size(75, 23)
+        Me.ButtonPvOpen.TabIndex = 39
+        Me.ButtonPvOpen.Text = "Pv open"
+        Me.ButtonPvOpen.UseVisualStyleBackColor = True
+        '
+        'ButtonPvClose
+        '
+        Me.ButtonPvClose.Location = New System.Drawing.Point(620, 149)
+        Me.ButtonPvClose.Name = "ButtonPvClose"
+        Me.ButtonPvClose.Size = New System.Drawing.Size(75, 23)
+        Me.ButtonPvClose.TabIndex = 40
+        Me.ButtonPvClose.Text = "Pv close"
+        Me.ButtonPvClose.UseVisualStyleBackColor = True
+        '
         'LabelMapRow1
         '
         Me.LabelMapRow1.AutoSize = True
         Me.LabelMapRow1.Location = New System.Drawing.Point(12, 243)
         Me.LabelMapRow1.Name = "LabelMapRow1"
-        Me.LabelMapRow1.TabIndex = 39
+        Me.LabelMapRow1.TabIndex = 41
         Me.LabelMapRow1.Text = "Map 1 angle"
         '
         'LabelMapRow2
@@ -424,7 +444,7 @@ Partial Class Form1
         Me.LabelMapRow2.AutoSize = True
         Me.LabelMapRow2.Location = New System.Drawing.Point(12, 269)
         Me.LabelMapRow2.Name = "LabelMapRow2"
-        Me.LabelMapRow2.TabIndex = 40
+        Me.LabelMapRow2.TabIndex = 42
         Me.LabelMapRow2.Text = "Map 1 rpm"
         '
         'LabelMapRow3
@@ -432,7 +452,7 @@ Partial Class Form1
         Me.LabelMapRow3.AutoSize = True
         Me.LabelMapRow3.Location = New System.Drawing.Point(12, 303)
         Me.LabelMapRow3.Name = "LabelMapRow3"
-        Me.LabelMapRow3.TabIndex = 41
+        Me.LabelMapRow3.TabIndex = 43
         Me.LabelMapRow3.Text = "Map 2 angle"
         '
         'LabelMapRow4
@@ -440,7 +460,7 @@ Partial Class Form1
         Me.LabelMapRow4.AutoSize = True
         Me.LabelMapRow4.Location = New System.Drawing.Point(12, 329)
         Me.LabelMapRow4.Name = "LabelMapRow4"
-        Me.LabelMapRow4.TabIndex = 42
+        Me.LabelMapRow4.TabIndex = 44
         Me.LabelMapRow4.Text = "Map 2 rpm"
         '
         'Form1
@@ -452,6 +472,8 @@ Partial Class Form1
         Me.Controls.Add(Me.LabelMapRow3)
         Me.Controls.Add(Me.LabelMapRow2)
         Me.Controls.Add(Me.LabelMapRow1)
+        Me.Controls.Add(Me.ButtonPvClose)
+        Me.Controls.Add(Me.ButtonPvOpen)
         Me.Controls.Add(Me.ButtonCoilTest)
         Me.Controls.Add(Me.ButtonWrite)
         Me.Controls.Add(Me.ButtonRead)
@@ -551,6 +573,8 @@ Partial Class Form1
     Friend WithEvents ButtonRead As System.Windows.Forms.Button
     Friend WithEvents ButtonWrite As System.Windows.Forms.Button
     Friend WithEvents ButtonCoilTest As System.Windows.Forms.Button
+    Friend WithEvents ButtonPvOpen As System.Windows.Forms.Button
+    Friend WithEvents ButtonPvClose As System.Windows.Forms.Button
     Friend WithEvents LabelMapRow1 As System.Windows.Forms.Label
     Friend WithEvents LabelMapRow2 As System.Windows.Forms.Label
     Friend WithEvents LabelMapRow3 As System.Windows.Forms.Label

@@ -79,6 +79,16 @@ Public Class Form1
         FormIgnCoilTest.Show()
     End Sub
 
+    ' tries the power valve's open position
+    Private Sub ButtonPvOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPvOpen.Click
+        FormPvOpen.ShowDialog()
+    End Sub
+
+    ' tries the power valve's close position
+    Private Sub ButtonPvClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPvClose.Click
+        FormPvClose.ShowDialog()
+    End Sub
+
     ' turns the calibration controls and the board's buttons on or off
     Public Sub EnableAllFunctions(ByVal enable As Boolean)
         For Each ctl As Control In Controls

@@ -66,9 +66,11 @@ Module serial_mod
         Return AVR_Request("D", HEX_BYTE)
     End Function
 
-    ' runs a command on the board
-    Public Sub AVR_SendCommand(ByVal command As Integer)
-        AVR_Request("C" & ConvertDecToStr(command), "K")
+    ' runs a command on the board, with a 16-bit value where the command takes one
+    Public Sub AVR_SendCommand(ByVal command As Integer, Optional ByVal value As Integer? = Nothing)
+        Dim request As String = "C" & ConvertDecToStr(command)
+        If value.HasValue Then request = request & Convert16DecToStr(value)
+        AVR_Request(request, "K")
     End Sub
 
     ' reads the device code, and shows the board's name and its calibration description

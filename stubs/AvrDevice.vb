@@ -81,6 +81,10 @@ Module AvrDevice
                 For i As Integer = 0 To 5
                     live(34 + i) = CByte(readings(i))
                 Next
+            Case 7, 8
+                ' power valve open or close test: live data 40 is its error flag, set when the
+                ' position is beyond the valve's travel
+                live(40) = If(Convert.ToUInt16(value, 16) > CInt(state("travel")), 1, 0)
             Case Else
                 Throw New ArgumentException("unknown command")
         End Select

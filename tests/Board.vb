@@ -54,6 +54,8 @@ Public Class Board
     Public Sub Dispose() Implements IDisposable.Dispose
         MyProject.Forms.FormUsernamePassword = Nothing
         MyProject.Forms.FormIgnCoilTest = Nothing
+        MyProject.Forms.FormPvOpen = Nothing
+        MyProject.Forms.FormPvClose = Nothing
         MyProject.Forms.Form1 = Nothing
         avrPort.Close()
         avrConnectStatus = 0
