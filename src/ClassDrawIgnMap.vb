@@ -6,8 +6,8 @@ Public Class ClassDrawIgnMap
     Public Sub New(ByVal frm As Form, ByVal top As Integer, ByVal decimals As Integer, ByVal maximum As Decimal)
         For i As Integer = 1 To Form1.NrOfControls
             points(i) = New ClassNumericUpDown()
-            points(i).Location = New Point(80 + (i - 1) * 48, top)
-            points(i).Size = New Size(46, 20)
+            points(i).Location = New Point(80 + (i - 1) * 52, top)
+            points(i).Size = New Size(50, 20)
             points(i).DecimalPlaces = decimals
             points(i).Maximum = maximum
             frm.Controls.Add(points(i))

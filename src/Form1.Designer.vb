@@ -467,7 +467,7 @@ Partial Class Form1
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1050, 360)
+        Me.ClientSize = New System.Drawing.Size(1135, 360)
         Me.Controls.Add(Me.LabelMapRow4)
         Me.Controls.Add(Me.LabelMapRow3)
         Me.Controls.Add(Me.LabelMapRow2)
