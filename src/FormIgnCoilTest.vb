@@ -7,9 +7,13 @@ Public Class FormIgnCoilTest
 
     End Sub
 
+    ' Reads both coils every tick while the form is open and the board connected, so the readings
+    ' follow the running test.
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         Dim rtn As String
+
+        If avrConnectStatus = 0 Then Exit Sub
 
         AVR_SetAddress(0)
         rtn = Avr_ReadData()
@@ -32,11 +36,13 @@ Public Class FormIgnCoilTest
 
         AVR_SetAddress(36)
         rtn = Avr_ReadData()             ' Error
-        ' A flag of 1 replaces both readings with "--".
+        ' A flag of 1 replaces both readings with "--"; a flag of 0 clears the error shown before.
         If (rtn = 1) Then
             LabelError1.Text = "Error !"
             LabelDwell1.Text = "--"
             LabelCurrent1.Text = "--"
+        Else
+            LabelError1.Text = ""
         End If
 
         ' IGN Coil2
@@ -59,10 +65,9 @@ Public Class FormIgnCoilTest
             LabelError2.Text = "Error !"
             LabelDwell2.Text = "--"
             LabelCurrent2.Text = "--"
+        Else
+            LabelError2.Text = ""
         End If
-
-        ' Stops the timer after one pass, so each coil is read only once per opening of the form.
-        Timer1.Enabled = False
 
     End Sub
 

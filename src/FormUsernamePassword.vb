@@ -30,12 +30,13 @@ Public Class FormUsernamePassword
                 strData = ""
             End If
 
-            '--- Copies string to text file ---
+            '--- Adds the username and a SHA-256 hash of the pair, not the password, to the text file, once ---
+            Dim entry As String = AvrUsername + BitConverter.ToString(System.Security.Cryptography.SHA256.Create().ComputeHash(System.Text.Encoding.UTF8.GetBytes(AvrUsername + AvrPassword))).Replace("-", "")
             Dim objWriter As New System.IO.StreamWriter(FileName, False)
             If (strData.Length = 0) Then
-                strData = AvrUsername + AvrPassword
-            Else
-                strData = strData + AvrUsername + AvrPassword
+                strData = entry
+            ElseIf Not strData.Contains(entry) Then
+                strData = strData + entry
             End If
             objWriter.Write(strData)
             objWriter.Close()

@@ -42,10 +42,11 @@ Public Class Board
         MyProject.Forms.FormUsernamePassword.ButtonOk.PerformClick()
     End Sub
 
-    ' lets the program's forms handle their events (their timers among them) until the timer stops
-    Public Sub WaitForTimer(ByVal timer As Timer)
-        Dim until As Date = Date.Now.AddSeconds(5)
-        Do While timer.Enabled And Date.Now < until
+    ' lets the program's forms handle their events (their timers among them) until done is true,
+    ' for the seconds at most
+    Public Sub WaitUntil(ByVal done As Func(Of Boolean), Optional ByVal seconds As Integer = 5)
+        Dim until As Date = Date.Now.AddSeconds(seconds)
+        Do While Not done() And Date.Now < until
             Application.DoEvents()
             Threading.Thread.Sleep(10)
         Loop

@@ -9,13 +9,20 @@ Public Class LoginTests
             Assert.Equal("PIIS-23 STREET  ", main.LabelDescription.Text)
             Assert.True(main.StaticAngle.Enabled)
             Assert.Equal(1, avrConnectStatus)
-            Assert.Equal("dalvepiis23", File.ReadAllText(Path.Combine(board.Folder, "heu02uspw.dat")))
+            ' the login is kept without the password in clear text
+            Dim saved As String = File.ReadAllText(Path.Combine(board.Folder, "heu02uspw.dat"))
+            Assert.StartsWith("dalve", saved)
+            Assert.DoesNotContain("piis23", saved)
 
             ' the same button disconnects
             main.ButtonConnect.PerformClick()
             Assert.False(main.StaticAngle.Enabled)
             Assert.Equal(0, avrConnectStatus)
             Assert.False(avrPort.IsOpen)
+
+            ' a second login adds the same pair no more
+            board.Login("dalve", "piis23")
+            Assert.Equal(saved, File.ReadAllText(Path.Combine(board.Folder, "heu02uspw.dat")))
         End Using
     End Sub
 

@@ -10,7 +10,7 @@ Public Class PowerValveTests
                                          For Each position As Integer In {900, 500}
                                              dialog.OpenPosition.Value = position
                                              dialog.ButtonTest.PerformClick()
-                                             board.WaitForTimer(dialog.Timer1)
+                                             board.WaitUntil(Function() Not dialog.Timer1.Enabled)
                                              shown.Add(dialog.LabelPvErr.Text)
                                          Next
                                          dialog.ButtonOk.PerformClick()
@@ -31,7 +31,7 @@ Public Class PowerValveTests
                                          For Each position As Integer In {801, 800}
                                              dialog.ClosePosition.Value = position
                                              dialog.ButtonTest.PerformClick()
-                                             board.WaitForTimer(dialog.Timer1)
+                                             board.WaitUntil(Function() Not dialog.Timer1.Enabled)
                                              shown.Add(dialog.LabelPvErr.Text)
                                          Next
                                          dialog.ButtonCancel.PerformClick()
