@@ -300,13 +300,11 @@ Module device_mod
 
     ' depending on device code, function returns the device name
     Public Function GetDeviceName(ByVal Device As UInteger) As String
-        Dim tmp08 As UInteger
-        tmp08 = Device
 
-        Select Case tmp08
+        Select Case Device
 
-            ' This must match DEVICE_CODE. Any other code returns "****".
-            Case 920
+            ' Any other code returns "****".
+            Case DEVICE_CODE
                 Return DEVICE_NAME
 
         End Select
