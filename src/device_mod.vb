@@ -85,7 +85,7 @@ Module device_mod
         txt = ""
 
         For i As Byte = 0 To 15
-            tmp08 = ConvertStrToDec(dataString.Substring((0 + i) * 2, 2))
+            tmp08 = ConvertStrToDec(dataString.Substring((DESCRIPTION_ADDR + i) * 2, 2))
             txt = txt & Chr(tmp08)
         Next
         Form1.LabelDescription.Text = txt
@@ -117,14 +117,14 @@ Module device_mod
             ctl = ctlArray.Angle(i + 1)
             ' Angles are stored in tenths of a degree. For i = 3 the field starts at (26 + 6) * 2
             ' = 64, and a raw value of 125 shows as 12.5.
-            ctl.Value = Convert16StrToDec(dataString.Substring((26 + i * 2) * 2, 4)) / 10
+            ctl.Value = Convert16StrToDec(dataString.Substring((IGN_MAP1_ANGLE_ADDR + i * 2) * 2, 4)) / 10
         Next
 
         ' map2 angle data
         ctlArray = Form1.Ign2Angle
         For i As Byte = 0 To Form1.NrOfControls - 1 Step 1
             ctl = ctlArray.Angle(i + 1)
-            ctl.Value = Convert16StrToDec(dataString.Substring((66 + i * 2) * 2, 4)) / 10
+            ctl.Value = Convert16StrToDec(dataString.Substring((IGN_MAP2_ANGLE_ADDR + i * 2) * 2, 4)) / 10
         Next
 
 
@@ -133,14 +133,14 @@ Module device_mod
         For i As Byte = 0 To Form1.NrOfControls - 1 Step 1
             ctl = ctlArray.Rpm(i + 1)
             ' RPM points are stored unscaled as 16-bit values.
-            ctl.Value = Convert16StrToDec(dataString.Substring((106 + i * 2) * 2, 4))
+            ctl.Value = Convert16StrToDec(dataString.Substring((IGN_MAP1_RPM_ADDR + i * 2) * 2, 4))
         Next
 
         ' map2 rpm data
         ctlArray = Form1.Ign2Rpm
         For i As Byte = 0 To Form1.NrOfControls - 1 Step 1
             ctl = ctlArray.Rpm(i + 1)
-            ctl.Value = Convert16StrToDec(dataString.Substring((146 + i * 2) * 2, 4))
+            ctl.Value = Convert16StrToDec(dataString.Substring((IGN_MAP2_RPM_ADDR + i * 2) * 2, 4))
         Next
 
 
