@@ -27,7 +27,7 @@ Public Class Form1
         If comErr = 0 Then AvrUsername = AVR_Request("U", "*")
         If comErr = 0 Then AvrPassword = AVR_Request("P", "*")
         If comErr = 1 Then
-            MsgBox("Communication error!", 0, "Error!")
+            MsgBox("Communication error!", MsgBoxStyle.OkOnly, "Error!")
             Exit Sub
         End If
         FormUsernamePassword.Show()
@@ -43,7 +43,7 @@ Public Class Form1
             dataString = dataString & ConvertDecToStr(AVR_ReadEeprom())
         Next
         If comErr = 1 Then
-            MsgBox("Communication error!", 0, "Error!")
+            MsgBox("Communication error!", MsgBoxStyle.OkOnly, "Error!")
             Exit Sub
         End If
 
@@ -54,11 +54,11 @@ Public Class Form1
     ' writes the window's calibration to the board, byte by byte from address 0
     Private Sub ButtonWrite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonWrite.Click
         If ControlRpmPointsMap1() = 1 Then
-            MsgBox("The rpm points of map 1 must rise!", 0, "Error!")
+            MsgBox("The rpm points of map 1 must rise!", MsgBoxStyle.OkOnly, "Error!")
             Exit Sub
         End If
         If ControlRpmPointsMap2() = 1 Then
-            MsgBox("The rpm points of map 2 must rise!", 0, "Error!")
+            MsgBox("The rpm points of map 2 must rise!", MsgBoxStyle.OkOnly, "Error!")
             Exit Sub
         End If
 
@@ -71,7 +71,7 @@ Public Class Form1
             If comErr = 1 Then Exit For
             AVR_WriteEeprom(ConvertStrToDec(avrEepDataString.Substring(i * 2, 2)))
         Next
-        If comErr = 1 Then MsgBox("Communication error!", 0, "Error!")
+        If comErr = 1 Then MsgBox("Communication error!", MsgBoxStyle.OkOnly, "Error!")
     End Sub
 
     ' runs the ignition coil test

@@ -292,7 +292,7 @@ Module device_mod
             ' On any error the message is shown and the partly built string is returned. Its
             ' length tells whether collection finished, because a partial string need not be
             ' empty.
-            MsgBox("Data collection error!", 0, "Error!")
+            MsgBox("Data collection error!", MsgBoxStyle.OkOnly, "Error!")
         End Try
 
         Return dataString
