@@ -25,14 +25,12 @@ Public Class FormIgnCoilTest
         ' The board returns hex text in tenths, e.g. "1E" is 30, shown as 3.0 ms. Non-hex text
         ' throws.
         Dim dwell As Decimal = Convert.ToInt16(rtn, 16) / 10
-        rtn = dwell.ToString("F1")
-        LabelDwell1.Text = rtn & " ms"
+        LabelDwell1.Text = dwell.ToString("F1") & " ms"
 
         AVR_SetAddress(35)
         rtn = Avr_ReadData()             ' Current
         Dim current As Decimal = Convert.ToInt16(rtn, 16) / 10
-        rtn = current.ToString("F1")
-        LabelCurrent1.Text = rtn & " A"
+        LabelCurrent1.Text = current.ToString("F1") & " A"
 
         AVR_SetAddress(36)
         rtn = Avr_ReadData()             ' Error
@@ -50,14 +48,12 @@ Public Class FormIgnCoilTest
         AVR_SetAddress(37)
         rtn = Avr_ReadData()             ' Dwell time
         dwell = Convert.ToInt16(rtn, 16) / 10
-        rtn = dwell.ToString("F1")
-        LabelDwell2.Text = rtn & " ms"
+        LabelDwell2.Text = dwell.ToString("F1") & " ms"
 
         AVR_SetAddress(38)
         rtn = Avr_ReadData()             ' Current
         current = Convert.ToInt16(rtn, 16) / 10
-        rtn = current.ToString("F1")
-        LabelCurrent2.Text = rtn & " A"
+        LabelCurrent2.Text = current.ToString("F1") & " A"
 
         AVR_SetAddress(39)
         rtn = Avr_ReadData()             ' Error
