@@ -6,7 +6,7 @@ Public Class FormUsernamePassword
         Dim password As String
         Dim strData As String
         Dim FileName As String
-        Dim DocsPath As String
+        Dim TemplatesPath As String
 
         username = TextBoxUsername.Text
         password = TextBoxPassword.Text
@@ -17,9 +17,9 @@ Public Class FormUsernamePassword
             Form1.EnableAllFunctions(True)
             avrConnectStatus = 1
 
-            DocsPath = System.Environment.GetFolderPath(Environment.SpecialFolder.Templates)
+            TemplatesPath = System.Environment.GetFolderPath(Environment.SpecialFolder.Templates)
 
-            FileName = DocsPath & "\" & "heu02uspw.dat"
+            FileName = TemplatesPath & "\" & "heu02uspw.dat"
             If System.IO.File.Exists(FileName) Then
                 Dim fileReader As System.IO.StreamReader
                 fileReader = New System.IO.StreamReader(FileName)
